@@ -1,0 +1,55 @@
+' Each job of the page, posted over HTTP to the started site as a browser posts it, and checked in PostgreSQL.
+Public Class PageTests
+    Const Url As String = "http://127.0.0.1:8080/DoctorIncentive/DoctorIncentiveUpdation.aspx"
+    Const Db As String = "Host=127.0.0.1;Database=his;Username=his;Password=his"
+
+    Private Shared Function Sql(ByVal text As String) As Object
+        Using con As New NpgsqlConnection(Db)
+            con.Open()
+            Return New NpgsqlCommand(text, con).ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Function Open() As String
+        Using client As New WebClient()
+            Return client.DownloadString(Url)
+        End Using
+    End Function
+
+    ' Posts the page's form as a browser does: its hidden and text boxes, its checked boxes, then the given
+    ' name/value pairs (Nothing takes a field out).
+    Private Shared Function Post(ByVal html As String, ByVal ParamArray values As String()) As String
+        Dim form As New NameValueCollection()
+        For Each input As Match In Regex.Matches(html, "<input [^>]*>")
+            Dim name As String = Attribute(input.Value, "name"), type As String = Attribute(input.Value, "type")
+            If type = "checkbox" AndAlso input.Value.Contains("checked") Then form(name) = "on"
+            If type = "hidden" OrElse type = "text" Then form(name) = WebUtility.HtmlDecode(If(Attribute(input.Value, "value"), ""))
+        Next
+        For i As Integer = 0 To values.Length - 1 Step 2
+            If values(i + 1) Is Nothing Then form.Remove(values(i)) Else form(values(i)) = values(i + 1)
+        Next
+        Using client As New WebClient()
+            Return Encoding.UTF8.GetString(client.UploadValues(Url, form))
+        End Using
+    End Function
+
+    Private Shared Function Attribute(ByVal tag As String, ByVal name As String) As String
+        Dim found As Match = Regex.Match(tag, " " & name & "=""([^""]*)""")
+        Return If(found.Success, found.Groups(1).Value, Nothing)
+    End Function
+
+    <Fact>
+    Public Sub OpenShowsTheFieldsAndTheLastUpdationDate()
+        Sql("INSERT INTO IncentiveUpdation VALUES ('H1', '2031-01-01', '2031-01-31', now() + interval '1 day')")
+        Try
+            Dim html As String = Open()
+            For Each part As String In {"id=""txtFromDate""", "id=""txtToDate""", "id=""chkAll""", "id=""chkRad""", "Include Radiology",
+                                        "S.No", "Doctor Name", "$txtDoctor""", "$btnAdd""", "id=""btnUpdate""", "id=""btnCancel""", "var HoCode = 'H1'"}
+                Assert.Contains(part, html)
+            Next
+            Assert.Matches("id=""hidUpdationdate"" type=""hidden"" value=""31/01/2031""", html)
+        Finally
+            Sql("DELETE FROM IncentiveUpdation WHERE To_Date = '2031-01-31'")
+        End Try
+    End Sub
+End Class
