@@ -42,6 +42,32 @@ Public Class DoctorIncentive_DoctorIncentiveUpdation
         End Using
     End Sub
 
+    Protected Sub rptDoctor_ItemCommand(ByVal source As Object, ByVal e As RepeaterCommandEventArgs) Handles rptDoctor.ItemCommand
+        Dim dt As DataTable = ViewState("Doctor")
+        If e.CommandName = "AddRow" Then
+            Dim code As String = CType(e.Item.FindControl("hidFootDocode"), HtmlInputHidden).Value
+            If code = "" Then
+                ShowMessage("Select a doctor from the list")
+                Return
+            ElseIf dt.Rows.Find(code) IsNot Nothing Then
+                ShowMessage("This doctor is already listed")
+                Return
+            End If
+            dt.Rows.Add(code, CType(e.Item.FindControl("txtDoctor"), HtmlInputText).Value)
+        ElseIf e.CommandName = "DeleteRow" Then
+            dt.Rows.Remove(dt.Rows.Find(e.CommandArgument))
+        End If
+        BindDoctor(dt)
+    End Sub
+
+    Protected Sub chkAll_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkAll.CheckedChanged
+        rptDoctor.Visible = Not chkAll.Checked
+    End Sub
+
+    Private Sub ShowMessage(ByVal message As String)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "Message", "alert('" & message & "');", True)
+    End Sub
+
     Private Function NewDoctorTable() As DataTable
         Dim dt As New DataTable("Doctor")
         dt.Columns.Add("Do_Code")

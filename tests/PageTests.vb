@@ -38,6 +38,12 @@ Public Class PageTests
         Return If(found.Success, found.Groups(1).Value, Nothing)
     End Function
 
+    ' Chooses a doctor in the footer's box and clicks its add button.
+    Private Shared Function Add(ByVal html As String, ByVal code As String, ByVal name As String) As String
+        Dim footer As String = Regex.Match(html, "name=""([^""]*)\$btnAdd""").Groups(1).Value
+        Return Post(html, footer & "$hidFootDocode", code, footer & "$txtDoctor", name, footer & "$btnAdd.x", "1", footer & "$btnAdd.y", "1")
+    End Function
+
     <Fact>
     Public Sub OpenShowsTheFieldsAndTheLastUpdationDate()
         Sql("INSERT INTO IncentiveUpdation VALUES ('H1', '2031-01-01', '2031-01-31', now() + interval '1 day')")
@@ -51,5 +57,41 @@ Public Class PageTests
         Finally
             Sql("DELETE FROM IncentiveUpdation WHERE To_Date = '2031-01-31'")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub FindListsThisHospitalsDoctorsHoldingTheText()
+        Using client As New WebClient()
+            Dim json As String = client.DownloadString(Url.Replace("DoctorIncentiveUpdation.aspx", "DoctorSearch.ashx?Text=kum&HoCode=H1"))
+            Assert.Equal("[{""Do_Code"":""D01"",""Doc_Name"":""Dr. Anand Kumar""},{""Do_Code"":""D03"",""Doc_Name"":""Dr. Kumaresan""}]", json)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddListsTheChosenDoctorOnce()
+        Dim html As String = Add(Open(), "", "Dr. Anand Kumar")
+        Assert.Contains("alert('Select a doctor from the list')", html)
+        Assert.DoesNotContain("hidDocode", html)
+        html = Add(html, "D01", "Dr. Anand Kumar")
+        Assert.Matches("1\s*</td>\s*<td[^>]*>\s*Dr. Anand Kumar", html)
+        html = Add(html, "D01", "Dr. Anand Kumar")
+        Assert.Contains("alert('This doctor is already listed')", html)
+        Assert.Single(Regex.Matches(html, "hidDocode_\d+"" type=""hidden"" value=""D01"""))
+    End Sub
+
+    <Fact>
+    Public Sub RemoveTakesTheDoctorOffTheTable()
+        Dim html As String = Add(Add(Open(), "D01", "Dr. Anand Kumar"), "D02", "Dr. Priya Raman")
+        Dim row As String = Regex.Match(html, "name=""([^""]*)\$hidDocode""[^>]*value=""D01""").Groups(1).Value
+        html = Post(html, row & "$imgDelete.x", "1", row & "$imgDelete.y", "1")
+        Assert.DoesNotContain("Dr. Anand Kumar", html)
+        Assert.Matches("1\s*</td>\s*<td[^>]*>\s*Dr. Priya Raman", html)
+    End Sub
+
+    <Fact>
+    Public Sub IncludeAllDoctorHidesTheTableWhileChecked()
+        Dim html As String = Post(Open(), "chkAll", "on", "__EVENTTARGET", "chkAll")
+        Assert.DoesNotContain("id=""tblDoctor""", html)
+        Assert.Contains("id=""tblDoctor""", Post(html, "chkAll", Nothing, "__EVENTTARGET", "chkAll"))
     End Sub
 End Class
