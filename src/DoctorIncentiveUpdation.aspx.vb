@@ -64,6 +64,59 @@ Public Class DoctorIncentive_DoctorIncentiveUpdation
         rptDoctor.Visible = Not chkAll.Checked
     End Sub
 
+    Protected Sub btnUpdate_ServerClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnUpdate.ServerClick
+        If hidConfirm.Value <> "Y" Then Return
+        Dim fromDate, toDate As Date
+        If Not Date.TryParseExact(txtFromDate.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, fromDate) OrElse
+           Not Date.TryParseExact(txtToDate.Value, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, toDate) Then
+            ShowMessage("Enter the dates as dd/mm/yyyy")
+            Return
+        ElseIf fromDate > toDate Then
+            ShowMessage("From Date must not be after To Date")
+            Return
+        End If
+        Dim dt As DataTable = ViewState("Doctor")
+        If Not chkAll.Checked AndAlso dt.Rows.Count = 0 Then
+            ShowMessage("Add a doctor or check Include All Doctor")
+            Return
+        End If
+        Dim bills As Integer
+        Using con As New NpgsqlConnection(ConnectionString)
+            con.Open()
+            Using tran As NpgsqlTransaction = con.BeginTransaction()
+                Dim cmd As New NpgsqlCommand("UPDATE BillDetail b SET Incentive_Amt = b.Amount * d.Incentive_Per / 100 FROM DoctorMaster d " &
+                    "WHERE d.Do_Code = b.Do_Code AND b.HoCode = @HoCode AND b.Bill_Date BETWEEN @FromDate AND @ToDate " &
+                    "AND (@All OR b.Do_Code = ANY(@Doctors)) AND (@Rad OR b.Service_Type IS DISTINCT FROM 'RAD')", con, tran)
+                cmd.Parameters.AddWithValue("HoCode", Session("HoCode"))
+                cmd.Parameters.AddWithValue("FromDate", fromDate)
+                cmd.Parameters.AddWithValue("ToDate", toDate)
+                cmd.Parameters.AddWithValue("All", chkAll.Checked)
+                cmd.Parameters.AddWithValue("Doctors", (From r As DataRow In dt.Rows Select CStr(r("Do_Code"))).ToArray())
+                cmd.Parameters.AddWithValue("Rad", chkRad.Checked)
+                bills = cmd.ExecuteNonQuery()
+                cmd = New NpgsqlCommand("INSERT INTO IncentiveUpdation (HoCode, From_Date, To_Date, Updation_Date) VALUES (@HoCode, @FromDate, @ToDate, now())", con, tran)
+                cmd.Parameters.AddWithValue("HoCode", Session("HoCode"))
+                cmd.Parameters.AddWithValue("FromDate", fromDate)
+                cmd.Parameters.AddWithValue("ToDate", toDate)
+                cmd.ExecuteNonQuery()
+                tran.Commit()
+            End Using
+        End Using
+        LoadUpdationDate()
+        hidConfirm.Value = ""
+        ShowMessage("Incentive updated for " & bills & " bill(s)")
+    End Sub
+
+    Protected Sub btnCancel_ServerClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.ServerClick
+        txtFromDate.Value = ""
+        txtToDate.Value = ""
+        hidConfirm.Value = ""
+        chkAll.Checked = False
+        chkRad.Checked = False
+        rptDoctor.Visible = True
+        BindDoctor(NewDoctorTable())
+    End Sub
+
     Private Sub ShowMessage(ByVal message As String)
         ScriptManager.RegisterStartupScript(Me, Me.GetType(), "Message", "alert('" & message & "');", True)
     End Sub

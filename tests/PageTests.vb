@@ -44,6 +44,16 @@ Public Class PageTests
         Return Post(html, footer & "$hidFootDocode", code, footer & "$txtDoctor", name, footer & "$btnAdd.x", "1", footer & "$btnAdd.y", "1")
     End Function
 
+    ' Posts Update for November 2026, confirmed, after clearing every bill's incentive.
+    Private Shared Function Update(ByVal html As String, ByVal ParamArray values As String()) As String
+        Sql("UPDATE BillDetail SET Incentive_Amt = NULL")
+        Return Post(html, {"txtFromDate", "01/11/2026", "txtToDate", "30/11/2026", "hidConfirm", "Y", "__EVENTTARGET", "btnUpdate"}.Concat(values).ToArray())
+    End Function
+
+    Private Shared Function Incentives() As String
+        Return CStr(Sql("SELECT string_agg(Bill_No || '=' || coalesce(Incentive_Amt::text, '-'), ' ' ORDER BY Bill_No) FROM BillDetail"))
+    End Function
+
     <Fact>
     Public Sub OpenShowsTheFieldsAndTheLastUpdationDate()
         Sql("INSERT INTO IncentiveUpdation VALUES ('H1', '2031-01-01', '2031-01-31', now() + interval '1 day')")
@@ -93,5 +103,45 @@ Public Class PageTests
         Dim html As String = Post(Open(), "chkAll", "on", "__EVENTTARGET", "chkAll")
         Assert.DoesNotContain("id=""tblDoctor""", html)
         Assert.Contains("id=""tblDoctor""", Post(html, "chkAll", Nothing, "__EVENTTARGET", "chkAll"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateSetsTheListedDoctorsIncentiveWithRadiologyOnlyWhenChecked()
+        Dim html As String = Update(Add(Open(), "D01", "Dr. Anand Kumar"))
+        Assert.Contains("alert('Incentive updated for 1 bill(s)')", html)
+        Assert.Equal("B001=100.00 B002=- B003=- B004=- B005=- B006=-", Incentives())
+        Assert.Contains("id=""hidUpdationdate"" type=""hidden"" value=""30/11/2026""", html)
+        Assert.Matches("id=""hidConfirm""[^>]*class=""textbox"" (value="""" )?/>", html)
+        Assert.Contains("alert('Incentive updated for 2 bill(s)')", Update(html, "chkRad", "on"))
+        Assert.Equal("B001=100.00 B002=200.00 B003=- B004=- B005=- B006=-", Incentives())
+    End Sub
+
+    <Fact>
+    Public Sub UpdateWithIncludeAllDoctorCoversEveryDoctorOfTheHospital()
+        Assert.Contains("alert('Incentive updated for 2 bill(s)')", Update(Open(), "chkAll", "on"))
+        Assert.Equal("B001=100.00 B002=- B003=200.00 B004=- B005=- B006=-", Incentives())
+    End Sub
+
+    <Fact>
+    Public Sub CancelGoesBackToTheOpeningState()
+        Dim html As String = Post(Add(Open(), "D01", "Dr. Anand Kumar"), "txtFromDate", "01/11/2026", "chkRad", "on", "chkAll", "on", "__EVENTTARGET", "chkAll")
+        html = Post(html, "__EVENTTARGET", "btnCancel")
+        Assert.Contains("id=""txtFromDate"" type=""text""", html)
+        Assert.DoesNotContain("01/11/2026", html)
+        Assert.DoesNotContain("checked", html)
+        Assert.Contains("id=""tblDoctor""", html)
+        Assert.DoesNotContain("hidDocode", html)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateChangesNothingOnAFault()
+        Dim listed As String = Add(Open(), "D01", "Dr. Anand Kumar")
+        Dim updations As Object = Sql("SELECT count(*) FROM IncentiveUpdation")
+        Assert.Contains("alert('From Date must not be after To Date')", Update(listed, "txtFromDate", "01/12/2026"))
+        Assert.Contains("alert('Enter the dates as dd/mm/yyyy')", Update(listed, "txtToDate", "31/02/2026"))
+        Assert.Contains("alert('Add a doctor or check Include All Doctor')", Update(Open()))
+        Assert.DoesNotContain("Incentive updated", Update(listed, "hidConfirm", ""))
+        Assert.Equal("B001=- B002=- B003=- B004=- B005=- B006=-", Incentives())
+        Assert.Equal(updations, Sql("SELECT count(*) FROM IncentiveUpdation"))
     End Sub
 End Class
