@@ -94,10 +94,7 @@ Public Class DoctorIncentive_DoctorIncentiveUpdation
                 cmd.Parameters.AddWithValue("Doctors", (From r As DataRow In dt.Rows Select CStr(r("Do_Code"))).ToArray())
                 cmd.Parameters.AddWithValue("Rad", chkRad.Checked)
                 bills = cmd.ExecuteNonQuery()
-                cmd = New NpgsqlCommand("INSERT INTO IncentiveUpdation (HoCode, From_Date, To_Date, Updation_Date) VALUES (@HoCode, @FromDate, @ToDate, now())", con, tran)
-                cmd.Parameters.AddWithValue("HoCode", Session("HoCode"))
-                cmd.Parameters.AddWithValue("FromDate", fromDate)
-                cmd.Parameters.AddWithValue("ToDate", toDate)
+                cmd.CommandText = "INSERT INTO IncentiveUpdation (HoCode, From_Date, To_Date, Updation_Date) VALUES (@HoCode, @FromDate, @ToDate, now())"
                 cmd.ExecuteNonQuery()
                 tran.Commit()
             End Using
