@@ -201,7 +201,7 @@ Public Class doctorincentive_doctorincentiveupdation_aspx
         check.ApplyStyleSheetSkin(Me)
         check.ID = "chkAll"
         check.AutoPostBack = True
-        check.TabIndex = CShort(7)
+        check.TabIndex = 7
         Return check
     End Function
 
@@ -213,7 +213,7 @@ Public Class doctorincentive_doctorincentiveupdation_aspx
         check.ApplyStyleSheetSkin(Me)
         check.ID = "chkRad"
         check.AutoPostBack = True
-        check.TabIndex = CShort(8)
+        check.TabIndex = 8
         Return check
     End Function
 
@@ -353,7 +353,7 @@ Public Class doctorincentive_doctorincentiveupdation_aspx
         button.CssClass = "NewButton"
         button.ID = "btnAdd"
         button.ToolTip = "Add Item"
-        button.TabIndex = CShort(9)
+        button.TabIndex = 9
         Return button
     End Function
 
