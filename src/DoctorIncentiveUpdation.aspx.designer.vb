@@ -431,47 +431,27 @@ Public Class doctorincentive_doctorincentiveupdation_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Private Sub __BuildControl__control9(ByVal __ctrl As Control)
-        Dim updationHidden As HtmlInputHidden
-        Dim cancelButton As HtmlInputButton
-        Dim periodSpan As HtmlGenericControl
-        Dim fromText As HtmlInputText
-        Dim toText As HtmlInputText
-        Dim allCheck As CheckBox
-        Dim radCheck As CheckBox
-        Dim doctorRepeater As Repeater
-        Dim confirmHidden As HtmlInputHidden
-        Dim updateButton As HtmlInputButton
         Dim parser As IParserAccessor = __ctrl
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1798, 341, True))
-        updationHidden = Me.__BuildControlhidUpdationdate()
-        parser.AddParsedSubObject(updationHidden)
+        parser.AddParsedSubObject(Me.__BuildControlhidUpdationdate())
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2139, 820, True))
-        periodSpan = Me.__BuildControlSpan3()
-        parser.AddParsedSubObject(periodSpan)
+        parser.AddParsedSubObject(Me.__BuildControlSpan3())
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2959, 431, True))
-        fromText = Me.__BuildControltxtFromDate()
-        parser.AddParsedSubObject(fromText)
+        parser.AddParsedSubObject(Me.__BuildControltxtFromDate())
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3390, 328, True))
-        toText = Me.__BuildControltxtToDate()
-        parser.AddParsedSubObject(toText)
+        parser.AddParsedSubObject(Me.__BuildControltxtToDate())
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3718, 498, True))
-        allCheck = Me.__BuildControlchkAll()
-        parser.AddParsedSubObject(allCheck)
+        parser.AddParsedSubObject(Me.__BuildControlchkAll())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    <label>" & vbCrLf & "                                        Include All Doctor</label>" & vbCrLf & "                                </td>" & vbCrLf & "                                <td>" & vbCrLf & "                                    "))
-        radCheck = Me.__BuildControlchkRad()
-        parser.AddParsedSubObject(radCheck)
+        parser.AddParsedSubObject(Me.__BuildControlchkRad())
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4216, 425, True))
-        doctorRepeater = Me.__BuildControlrptDoctor()
-        parser.AddParsedSubObject(doctorRepeater)
+        parser.AddParsedSubObject(Me.__BuildControlrptDoctor())
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4641, 635, True))
-        confirmHidden = Me.__BuildControlhidConfirm()
-        parser.AddParsedSubObject(confirmHidden)
+        parser.AddParsedSubObject(Me.__BuildControlhidConfirm())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            "))
-        updateButton = Me.__BuildControlbtnUpdate()
-        parser.AddParsedSubObject(updateButton)
+        parser.AddParsedSubObject(Me.__BuildControlbtnUpdate())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            "))
-        cancelButton = Me.__BuildControlbtnCancel()
-        parser.AddParsedSubObject(cancelButton)
+        parser.AddParsedSubObject(Me.__BuildControlbtnCancel())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            " & vbCrLf & "                        </td>" & vbCrLf & "                    </tr>" & vbCrLf & "                </table>" & vbCrLf & "            </div>   x" & vbCrLf & "        "))
     End Sub
 
