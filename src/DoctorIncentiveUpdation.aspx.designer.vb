@@ -93,24 +93,13 @@ Public Class doctorincentive_doctorincentiveupdation_aspx
         Dim head As New HtmlHead("head")
         Me.Head1 = head
         head.ID = "Head1"
-        Dim title As HtmlTitle = Me.__BuildControl__control2()
-        Dim link1 As HtmlLink
-        Dim link2 As HtmlLink
-        Dim link3 As HtmlLink
-        Dim link4 As HtmlLink
-        Dim link5 As HtmlLink
         Dim parser As IParserAccessor = head
-        parser.AddParsedSubObject(title)
-        link1 = Me.__BuildControl__control3()
-        parser.AddParsedSubObject(link1)
-        link2 = Me.__BuildControl__control4()
-        parser.AddParsedSubObject(link2)
-        link3 = Me.__BuildControl__control5()
-        parser.AddParsedSubObject(link3)
-        link4 = Me.__BuildControl__control6()
-        parser.AddParsedSubObject(link4)
-        link5 = Me.__BuildControl__control7()
-        parser.AddParsedSubObject(link5)
+        parser.AddParsedSubObject(Me.__BuildControl__control2())
+        parser.AddParsedSubObject(Me.__BuildControl__control3())
+        parser.AddParsedSubObject(Me.__BuildControl__control4())
+        parser.AddParsedSubObject(Me.__BuildControl__control5())
+        parser.AddParsedSubObject(Me.__BuildControl__control6())
+        parser.AddParsedSubObject(Me.__BuildControl__control7())
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 524, True))
         Return head
     End Function
